@@ -1,0 +1,53 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Base of the tests: shows a Form1 as the program does, and puts back afterwards the
+''' ignoreitems.txt in the program folder (the test host's folder) that a test writes.
+''' </summary>
+Public MustInherit Class FormTest
+    Implements IDisposable
+
+    Protected ReadOnly IgnoreFile As String = Path.Combine(Application.StartupPath, "ignoreitems.txt")
+    Private ReadOnly savedIgnore As String()
+    Protected Form As Form1
+
+    Protected Sub New()
+        If IO.File.Exists(IgnoreFile) Then savedIgnore = IO.File.ReadAllLines(IgnoreFile)
+        Form = ShowForm()
+    End Sub
+
+    Protected Function ShowForm() As Form1
+        Dim f As New Form1
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>Writes the lines to a new dat file in a fresh temp folder and returns its path.</summary>
+    Protected Shared Function WriteDat(ParamArray lines As String()) As String
+        Dim folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(folder)
+        Dim file = Path.Combine(folder, "test.dat")
+        IO.File.WriteAllLines(file, lines)
+        Return file
+    End Function
+
+    Protected Sub Scan(dat As String)
+        Form.txtFilename.Text = dat
+        Form.cmdScan.Enabled = True
+        Form.cmdScan.PerformClick()
+    End Sub
+
+    Protected Shared Function Items(list As ListBox) As String()
+        Return list.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray()
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.Close()
+        If savedIgnore IsNot Nothing Then
+            IO.File.WriteAllLines(IgnoreFile, savedIgnore)
+        Else
+            IO.File.Delete(IgnoreFile)
+        End If
+    End Sub
+End Class
