@@ -42,6 +42,35 @@ Public MustInherit Class FormTest
         Return list.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray()
     End Function
 
+    ''' <summary>
+    ''' Clicks the button while a timer hands the first modal dialog that the click opens to answer.
+    ''' A failed check in answer, or a dialog that is still open after it, ends the dialog and fails
+    ''' the test instead of hanging it.
+    ''' </summary>
+    Protected Sub ClickAnswering(button As Button, answer As Action(Of Form))
+        Dim failure As Exception = Nothing
+        Dim answered As Form = Nothing
+        Using timer As New Timer With {.Interval = 200}
+            AddHandler timer.Tick,
+                Sub()
+                    Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
+                    If dialog Is Nothing Then Return
+                    Try
+                        If dialog Is answered Then Throw New Exception("The dialog stayed open after it was answered.")
+                        answered = dialog
+                        answer(dialog)
+                    Catch ex As Exception
+                        failure = ex
+                        dialog.DialogResult = DialogResult.Abort
+                    End Try
+                End Sub
+            timer.Start()
+            button.PerformClick()
+        End Using
+        If failure IsNot Nothing Then Throw failure
+        Assert.NotNull(answered)
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Form.Close()
         If savedIgnore IsNot Nothing Then
