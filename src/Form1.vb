@@ -41,8 +41,8 @@ Public Class Form1
         ' Chosen filters are discarded on every scan, including the re-scan after processing.
         lstfilterout.Items.Clear()
         lstignore.Items.Clear()
-        ' The ignore list is reloaded from ignoreitems.txt, so moves into or out of it that were
-        ' not written to that file are lost.
+        ' The ignore list is reloaded from ignoreitems.txt, which every move into or out of it
+        ' writes.
         load_ignore_items()
 
         'clear and populate list of games
@@ -133,10 +133,12 @@ Public Class Form1
 
     Private Sub cmdAddToIgnore_Click(sender As Object, e As EventArgs) Handles cmdAddToIgnore.Click
         move_items(lstkeep, lstignore)
+        writeIgnoreFile()
     End Sub
 
     Private Sub cmdRemoveFromIgnore_Click(sender As Object, e As EventArgs) Handles cmdRemoveFromIgnore.Click
         move_items(lstignore, lstkeep)
+        writeIgnoreFile()
     End Sub
     Sub writeIgnoreFile()
         ' Overwrites ignoreitems.txt with the current ignore list.
