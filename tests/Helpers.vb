@@ -71,6 +71,19 @@ Public MustInherit Class FormTest
         Assert.NotNull(answered)
     End Sub
 
+    ''' <summary>An answer that clicks the dialog's accept button.</summary>
+    Protected Shared Sub Accept(dialog As Form)
+        DirectCast(dialog.AcceptButton, Button).PerformClick()
+    End Sub
+
+    ''' <summary>An answer that types text into the dialog's editable box and clicks its accept button.</summary>
+    Protected Shared Function Typing(text As String) As Action(Of Form)
+        Return Sub(dialog)
+                   dialog.Controls.OfType(Of Control).First(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso DirectCast(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown)).Text = text
+                   Accept(dialog)
+               End Sub
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Form.Close()
         If savedIgnore IsNot Nothing Then

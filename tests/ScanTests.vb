@@ -2,6 +2,14 @@ Public Class ScanTests
     Inherits FormTest
 
     <Fact>
+    Sub BrowsePutsChosenPathInBoxAndEnablesScan()
+        Dim dat = WriteDat("<game name=""Alpha"">", "</game>")
+        ClickAnswering(Form.cmdBrowse, Typing(dat))
+        Assert.Equal(dat, Form.txtFilename.Text)
+        Assert.True(Form.cmdScan.Enabled)
+    End Sub
+
+    <Fact>
     Sub ScanListsGamesCountAndEachTagOnce()
         IO.File.WriteAllLines(IgnoreFile, {"(Proto)"})
         Scan(WriteDat("<datafile>",
