@@ -3,7 +3,7 @@ Public Class IgnoreTests
 
     <Fact>
     Sub IgnoredTagIsKeptInFileForLaterScansAndStarts()
-        If IO.File.Exists(IgnoreFile) Then IO.File.Delete(IgnoreFile)
+        IO.File.Delete(IgnoreFile)
         Dim dat = WriteDat("<game name=""Alpha (USA) (Rev 1)"">", "</game>")
         Scan(dat)
         Form.lstkeep.SelectedItem = "(USA)"
