@@ -38,8 +38,10 @@ Public Class Form1
 
         ' Reload lists
         lstkeep.Items.Clear()
-        ' Chosen filters are discarded on every scan, including the re-scan after processing.
+        ' Chosen filters and overrides are discarded on every scan, including the re-scan after
+        ' processing.
         lstfilterout.Items.Clear()
+        lstOverrides.Items.Clear()
         lstignore.Items.Clear()
         ' The ignore list is reloaded from ignoreitems.txt, which every move into or out of it
         ' writes.
@@ -317,6 +319,7 @@ Public Class Form1
                 dlg.lblRemainingCount.Text = dlg.lstRemaining.Items.Count
                 dlg.lblsourcecount.Text = dlg.lstSource.Items.Count
                 dlg.ShowDialog()
+                dlg.Dispose()
                 ToolStripProgressBar1.Value = 0
                 ToolStripStatusLabel1.Text = "Idle"
             End If

@@ -1,6 +1,6 @@
 Public Class PreviewChanges
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' Hides instead of closing, so the form and its filled lists stay alive.
+        ' Hides instead of closing; the caller disposes the form once ShowDialog returns.
         Me.Hide()
 
     End Sub
