@@ -173,7 +173,7 @@ Public Class Form1
 
             If FileIO.FileSystem.FileExists(txtFilename.Text) Then
                 cmdProcess.Enabled = False
-                Dim filehandle As String
+                Dim gamename As String
                 ToolStripStatusLabel1.Text = "Filtering Dat.."
                 ToolStripProgressBar1.Value = 0
                 Application.DoEvents()
@@ -193,7 +193,7 @@ Public Class Form1
                     End If
                     Application.DoEvents()
                     If InStr(LCase(tline), "<game ") > 0 Or InStr(LCase(tline), "<machine ") > 0 Then
-                        filehandle = tline.Replace("<game name=", "").Replace(">", "").Replace("<machine name=", "")
+                        gamename = tline.Replace("<game name=", "").Replace(">", "").Replace("<machine name=", "")
                         ' filterout True here means the game is kept; it becomes False only when a
                         ' filter word occurs in the line and no override word does.
                         filterout = True
@@ -213,12 +213,12 @@ Public Class Form1
                             End If
                         Next
                         If filterout Then
-                            handle_game(filehandle, tline, True, filein, fileout)
+                            handle_game(gamename, tline, True, filein, fileout)
 
 
                         Else
                             'game is filtered, so skip past all of this games entries
-                            handle_game(filehandle, tline, False, filein, fileout)
+                            handle_game(gamename, tline, False, filein, fileout)
                         End If
                     Else
                         ' this is not a game entry, so keep it
@@ -274,7 +274,7 @@ Public Class Form1
                 dlg.lstRemaining.Items.Clear()
                 dlg.lstSource.Items.Clear()
                 cmdProcess.Enabled = False
-                Dim filehandle As String
+                Dim gamename As String
                 Dim filein = FileIO.FileSystem.OpenTextFileReader(txtFilename.Text)
                 Dim tline As String
                 Dim filterout As Boolean = False
@@ -286,7 +286,7 @@ Public Class Form1
                             ToolStripProgressBar1.Value = 0
                         End If
                         Application.DoEvents()
-                        filehandle = tline.Replace("<game name=", "").Replace(">", "").Replace("<machine name=", "")
+                        gamename = tline.Replace("<game name=", "").Replace(">", "").Replace("<machine name=", "")
                         filterout = True
                         For i = 0 To lstfilterout.Items.Count - 1
                             If InStr(LCase(tline), LCase(lstfilterout.Items.Item(i))) Then
@@ -300,12 +300,12 @@ Public Class Form1
                                 Next
                             End If
                         Next
-                        dlg.lstSource.Items.Add(Trim(filehandle))
+                        dlg.lstSource.Items.Add(Trim(gamename))
 
                         If filterout Then
-                            dlg.lstRemaining.Items.Add(Trim(filehandle))
+                            dlg.lstRemaining.Items.Add(Trim(gamename))
                         Else
-                            dlg.lstFiltered.Items.Add(Trim(filehandle))
+                            dlg.lstFiltered.Items.Add(Trim(gamename))
                         End If
                     End If
 
