@@ -184,7 +184,7 @@ Public Class Form1
                 ' earlier file of that name.
                 Dim fileout = FileIO.FileSystem.OpenTextFileWriter(txtFilename.Text & ".filtered.dat", False)
                 Dim tline As String
-                Dim filterout As Boolean = False
+                Dim keepgame As Boolean = False
                 While filein.EndOfStream = False
                     tline = filein.ReadLine
                     ToolStripProgressBar1.Value = ToolStripProgressBar1.Value + 1
@@ -194,25 +194,25 @@ Public Class Form1
                     Application.DoEvents()
                     If InStr(LCase(tline), "<game ") > 0 Or InStr(LCase(tline), "<machine ") > 0 Then
                         gamename = tline.Replace("<game name=", "").Replace(">", "").Replace("<machine name=", "")
-                        ' filterout True here means the game is kept; it becomes False only when a
-                        ' filter word occurs in the line and no override word does.
-                        filterout = True
+                        ' A game is kept unless a filter word occurs in the line and no override
+                        ' word does.
+                        keepgame = True
                         For i = 0 To lstfilterout.Items.Count - 1
                             ' Match is a case-insensitive substring test on the whole opening
                             ' line, so a filter word also hits text in the name or other
                             ' attributes, not only bracketed tags.
                             If InStr(LCase(tline), LCase(lstfilterout.Items.Item(i))) Then
-                                filterout = False
+                                keepgame = False
                                 ' weve matched a filter word, check to see if we've matched an "override" word
                                 For j = 0 To lstOverrides.Items.Count - 1
                                     If InStr(LCase(tline), LCase(lstOverrides.Items.Item(j))) > 0 Then
-                                        filterout = True
+                                        keepgame = True
                                         Exit For
                                     End If
                                 Next
                             End If
                         Next
-                        If filterout Then
+                        If keepgame Then
                             handle_game(gamename, tline, True, filein, fileout)
 
 
@@ -277,7 +277,7 @@ Public Class Form1
                 Dim gamename As String
                 Dim filein = FileIO.FileSystem.OpenTextFileReader(txtFilename.Text)
                 Dim tline As String
-                Dim filterout As Boolean = False
+                Dim keepgame As Boolean = False
                 While filein.EndOfStream = False
                     tline = filein.ReadLine
                     If InStr(LCase(tline), "<game ") > 0 Or InStr(LCase(tline), "<machine ") > 0 Then
@@ -287,14 +287,14 @@ Public Class Form1
                         End If
                         Application.DoEvents()
                         gamename = tline.Replace("<game name=", "").Replace(">", "").Replace("<machine name=", "")
-                        filterout = True
+                        keepgame = True
                         For i = 0 To lstfilterout.Items.Count - 1
                             If InStr(LCase(tline), LCase(lstfilterout.Items.Item(i))) Then
-                                filterout = False
+                                keepgame = False
                                 ' weve matched a filter word, check to see if we've matched an "override" word
                                 For j = 0 To lstOverrides.Items.Count - 1
                                     If InStr(LCase(tline), LCase(lstOverrides.Items.Item(j))) > 0 Then
-                                        filterout = True
+                                        keepgame = True
                                         Exit For
                                     End If
                                 Next
@@ -302,7 +302,7 @@ Public Class Form1
                         Next
                         dlg.lstSource.Items.Add(Trim(gamename))
 
-                        If filterout Then
+                        If keepgame Then
                             dlg.lstRemaining.Items.Add(Trim(gamename))
                         Else
                             dlg.lstFiltered.Items.Add(Trim(gamename))
