@@ -60,10 +60,10 @@ Public Class Form1
                 While filein.EndOfStream = False
                     datline = filein.ReadLine
                     If InStr(datline, "<game ") Or InStr(datline, "<machine ") Then
-                        ' The bar only shows activity: it wraps at 100, the default Maximum,
-                        ' because setting Value above Maximum throws.
+                        ' The bar only shows activity: it wraps at Maximum, because setting Value
+                        ' above Maximum throws.
                         ToolStripProgressBar1.Value = ToolStripProgressBar1.Value + 1
-                        If ToolStripProgressBar1.Value = 100 Then
+                        If ToolStripProgressBar1.Value = ToolStripProgressBar1.Maximum Then
                             ToolStripProgressBar1.Value = 0
                         End If
                         Application.DoEvents()
@@ -188,7 +188,7 @@ Public Class Form1
                 While filein.EndOfStream = False
                     tline = filein.ReadLine
                     ToolStripProgressBar1.Value = ToolStripProgressBar1.Value + 1
-                    If ToolStripProgressBar1.Value = 100 Then
+                    If ToolStripProgressBar1.Value = ToolStripProgressBar1.Maximum Then
                         ToolStripProgressBar1.Value = 0
                     End If
                     Application.DoEvents()
@@ -282,7 +282,7 @@ Public Class Form1
                     tline = filein.ReadLine
                     If InStr(LCase(tline), "<game ") > 0 Or InStr(LCase(tline), "<machine ") > 0 Then
                         ToolStripProgressBar1.Value = ToolStripProgressBar1.Value + 1
-                        If ToolStripProgressBar1.Value = 100 Then
+                        If ToolStripProgressBar1.Value = ToolStripProgressBar1.Maximum Then
                             ToolStripProgressBar1.Value = 0
                         End If
                         Application.DoEvents()
